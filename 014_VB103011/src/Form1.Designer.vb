@@ -1,0 +1,75 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナで必要です。
+    Private components As System.ComponentModel.Container
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
+    'Windows フォーム デザイナを使用して変更できます。  
+    'コード エディタを使って変更しないでください。
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GoButton As System.Windows.Forms.Button
+    Friend WithEvents MessageLabel As System.Windows.Forms.Label
+    Friend WithEvents NumberTextBox As System.Windows.Forms.TextBox
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.GoButton = New System.Windows.Forms.Button
+        Me.NumberTextBox = New System.Windows.Forms.TextBox
+        Me.MessageLabel = New System.Windows.Forms.Label
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(16, 24)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(29, 12)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "数値"
+        '
+        'GoButton
+        '
+        Me.GoButton.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.GoButton.Location = New System.Drawing.Point(16, 56)
+        Me.GoButton.Name = "GoButton"
+        Me.GoButton.TabIndex = 2
+        Me.GoButton.Text = "実行"
+        '
+        'NumberTextBox
+        '
+        Me.NumberTextBox.Location = New System.Drawing.Point(80, 24)
+        Me.NumberTextBox.Name = "NumberTextBox"
+        Me.NumberTextBox.Size = New System.Drawing.Size(120, 19)
+        Me.NumberTextBox.TabIndex = 1
+        Me.NumberTextBox.Text = ""
+        '
+        'MessageLabel
+        '
+        Me.MessageLabel.AutoSize = True
+        Me.MessageLabel.Location = New System.Drawing.Point(16, 96)
+        Me.MessageLabel.Name = "MessageLabel"
+        Me.MessageLabel.Size = New System.Drawing.Size(0, 12)
+        Me.MessageLabel.TabIndex = 3
+        '
+        'Form1
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
+        Me.ClientSize = New System.Drawing.Size(248, 134)
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.MessageLabel, Me.GoButton, Me.NumberTextBox, Me.Label1})
+        Me.Name = "Form1"
+        Me.Text = "平方根が整数"
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

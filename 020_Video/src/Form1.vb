@@ -1,0 +1,35 @@
+Option Strict On
+
+Public Class Form1
+
+    Public Sub New()
+        MyBase.New()
+
+        '    この呼び出しは、Windows フォーム デザイナで必要です。
+        '
+        InitializeComponent()
+
+        '    InitializeComponent() 呼び出しの後に初期化処理を追加してください。
+        '
+    End Sub
+
+    ''' <summary>
+    ''' Standard minutes s satisfy s + (program - s)/3 = tape; e.g. program 150, tape 120 gives 105
+    ''' standard, 45 triple.
+    ''' </summary>
+    Private Sub GoButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoButton.Click
+
+        'ベースサイズ(LP(エルピー)で計算)
+        Dim program As Double = CDbl(ProgramTextBox.Text)
+        ' CDbl throws on empty or non-numeric text.
+        Dim tape As Double = CDbl(TapeTextBox.Text)
+
+        'ベースサイズ-テープのサイズ = 縮めた分の時間
+        Dim sito As Integer = CInt(Math.Floor((3 * tape - program) / 2))
+        '番組のサイズ - 縮めた分の時間
+        Dim Zoutai As Integer = CInt(program - sito)
+
+        MessageLabel.Text = "3倍モードで" & Zoutai & "分, " & "標準モードで" & sito & "分録画して下さい"
+
+    End Sub
+End Class
