@@ -1,0 +1,59 @@
+Imports System.Reflection
+Imports Xunit
+
+' Windows Forms under Mono has one UI thread: the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives the forms as a person does: types into them key by key, presses keys and answers the
+''' message boxes they show.
+''' </summary>
+Friend Module FormDriver
+
+    Private Const WM_KEYDOWN As Integer = &H100
+    Private Const WM_CHAR As Integer = &H102
+
+    Private ReadOnly WndProcMethod As MethodInfo =
+        GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+
+    ''' <summary>Types the text one character at a time, so the control's own limits apply.</summary>
+    Sub TypeKeys(ByVal target As Control, ByVal text As String)
+        For Each c As Char In text
+            WndProcMethod.Invoke(target, New Object() {Message.Create(target.Handle, WM_CHAR, New IntPtr(AscW(c)), IntPtr.Zero)})
+        Next
+    End Sub
+
+    ''' <summary>Presses a key in the control; the form's key handling (AcceptButton) sees it first.</summary>
+    Sub PressKey(ByVal target As Control, ByVal key As Keys)
+        Dim m As Message = Message.Create(target.Handle, WM_KEYDOWN, New IntPtr(key), IntPtr.Zero)
+        If Not target.PreProcessMessage(m) Then WndProcMethod.Invoke(target, New Object() {m})
+    End Sub
+
+    ''' <summary>
+    ''' Runs an action that shows a message box, closes the box and returns "caption: text", or
+    ''' Nothing when no box came.
+    ''' </summary>
+    Function MessageBoxOf(ByVal action As Action) As String
+        Dim seen As String = Nothing
+        Dim closer As New Timer() With {.Interval = 50}
+        AddHandler closer.Tick,
+            Sub()
+                For Each box As Form In Application.OpenForms
+                    If box.GetType().Name = "MessageBoxForm" Then
+                        Dim text As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                        seen = box.Text & ": " & CStr(text.GetValue(box))
+                        box.Close()
+                        Exit For
+                    End If
+                Next
+            End Sub
+        closer.Start()
+        Try
+            action()
+        Finally
+            closer.Dispose()
+        End Try
+        Return seen
+    End Function
+
+End Module
