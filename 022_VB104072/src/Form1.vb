@@ -15,9 +15,9 @@ Public Class Form1
         Dim Path As String
 
         Path = Application.StartupPath
-        ' Add a backslash only if absent; a drive-root path already ends with one.
-        If Path.Substring(Path.Length - 1) <> "\" Then
-            Path = Path & "\"
+        ' Add the platform's separator only if absent; a root path already ends with one.
+        If Path.Substring(Path.Length - 1) <> IO.Path.DirectorySeparatorChar Then
+            Path = Path & IO.Path.DirectorySeparatorChar
         End If
         Path = Path & "Reras.bmp"
         ' Throws if the file is missing or unreadable.
