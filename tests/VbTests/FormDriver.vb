@@ -30,19 +30,22 @@ Friend Module FormDriver
     End Sub
 
     ''' <summary>
-    ''' Runs an action that shows a message box, closes the box and returns "caption: text", or
-    ''' Nothing when no box came.
+    ''' Runs an action that shows message boxes, gives the first the answer (or closes it) and
+    ''' closes the others, and returns "caption: text" of each, joined by " / ", or Nothing when no
+    ''' box came.
     ''' </summary>
-    Function MessageBoxOf(ByVal action As Action) As String
+    Function MessageBoxOf(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.None) As String
         Dim seen As String = Nothing
+        Dim answered As New List(Of Form)
         Dim closer As New Timer() With {.Interval = 50}
         AddHandler closer.Tick,
             Sub()
                 For Each box As Form In Application.OpenForms
-                    If box.GetType().Name = "MessageBoxForm" Then
+                    If box.GetType().Name = "MessageBoxForm" AndAlso Not answered.Contains(box) Then
                         Dim text As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                        seen = box.Text & ": " & CStr(text.GetValue(box))
-                        box.Close()
+                        seen = If(seen Is Nothing, "", seen & " / ") & box.Text & ": " & CStr(text.GetValue(box))
+                        answered.Add(box)
+                        If answered.Count = 1 AndAlso answer <> DialogResult.None Then box.DialogResult = answer Else box.Close()
                         Exit For
                     End If
                 Next
