@@ -29,6 +29,44 @@ Friend Module FormDriver
         If Not target.PreProcessMessage(m) Then WndProcMethod.Invoke(target, New Object() {m})
     End Sub
 
+    ''' <summary>Clicks a control that has no PerformClick (a picture box), as the mouse does.</summary>
+    Sub ClickOn(ByVal target As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Raises one tick of a program's timer, without waiting for it.</summary>
+    Sub Tick(ByVal clock As Timer, Optional ByVal times As Integer = 1)
+        For i = 1 To times
+            GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(clock, New Object() {EventArgs.Empty})
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Runs an action that shows a file dialog, and chooses the file at path in it once the dialog
+    ''' lists it (Mono's dialog hangs when accepted while it is still reading the folder).
+    ''' </summary>
+    Sub ChooseFile(ByVal action As Action, ByVal path As String)
+        Dim chooser As New Timer() With {.Interval = 50}
+        AddHandler chooser.Tick,
+            Sub()
+                For Each dialog As Form In Application.OpenForms
+                    Dim listing = If(dialog.GetType().Name = "DialogForm", dialog.Controls.OfType(Of ListView)().FirstOrDefault(), Nothing)
+                    If listing IsNot Nothing AndAlso listing.Items.Cast(Of ListViewItem)().Any(Function(i) i.Text = IO.Path.GetFileName(path)) Then
+                        chooser.Stop()
+                        dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                        dialog.AcceptButton.PerformClick()
+                        Exit For
+                    End If
+                Next
+            End Sub
+        chooser.Start()
+        Try
+            action()
+        Finally
+            chooser.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Runs an action that shows message boxes, gives the first the answer (or closes it) and
     ''' closes the others, and returns "caption: text" of each, joined by " / ", or Nothing when no
