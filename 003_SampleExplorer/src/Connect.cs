@@ -48,6 +48,17 @@ namespace SampleExplorer{
 			SetCommandBar(Inc.barName, Inc.barTitle);
 		}
 
+		/// <summary>
+		/// Adds the add-in's button to the bar named barName and joins its Click to Connect.Click.
+		/// </summary>
+		private void SetCommandBar(string barName, string caption){
+			CommandBar bar = ((CommandBars)FDte.CommandBars)[barName];
+			FBar = bar.Controls.Add(MsoControlType.msoControlButton, Type.Missing, Type.Missing, Type.Missing, true);
+			FBar.Caption = caption;
+			FBarEvt = (CommandBarEvents)FDte.Events.get_CommandBarEvents(FBar);
+			FBarEvt.Click += new _dispCommandBarControlEvents_ClickEventHandler(Click);
+		}
+
 		public void Click(object commandBarControl, ref bool handled, ref bool cancelDefault){
 			// Relies on CreateObjects having run in OnConnection; otherwise Selecter is null.
 			Selecter.Open();

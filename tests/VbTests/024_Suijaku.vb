@@ -28,7 +28,8 @@ Public Class SuijakuTests
             Assert.All(Cards(f), Sub(c) Assert.Same(f.BackPictureBox.Image, c.Image))
             Dim dealt = Deal(f)
             For n = 0 To 7
-                Assert.Equal(2, dealt.Count(Function(v) v = n))
+                Dim face = n
+                Assert.Equal(2, dealt.Count(Function(v) v = face))
             Next
             For n = 0 To 7
                 Dim a = Array.IndexOf(dealt, n)

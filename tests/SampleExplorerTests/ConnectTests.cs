@@ -1,0 +1,56 @@
+using System;
+using System.Linq;
+using System.Windows.Forms;
+using SampleExplorer;
+using Xunit;
+
+namespace SampleExplorerTests {
+	public class ConnectTests {
+		[Fact]
+		public void ConnectingPutsTheButtonOnToolsAndDisconnectingClosesTheWindowsAndRemovesIt() {
+			Host.Run(host => {
+				Assert.Equal(new[] { "サンプルエクスプローラ" }, host.Tools.Controls.Select(c => c.Caption));
+				formView viewer = Connect.Viewer;
+				viewer.Show();
+				host.Close();
+				Assert.True(viewer.IsDisposed);
+				Assert.Empty(host.Tools.Controls);
+				Assert.Null(Connect.Selecter);
+				Assert.Null(Connect.Viewer);
+			});
+		}
+
+		[Fact]
+		public void TheButtonOpensTheSelectWindowWithTheAdviceWhenNoFileIsLoaded() {
+			Host.Run(host => {
+				Host.WhileSelectOpen(host, select => {
+					Assert.Equal("サンプルエクスプローラー", select.Text);
+					CsvTree tree = Host.Field<CsvTree>(select, "treeView");
+					Assert.Equal(new[] { Inc.noFileAdvice }, tree.Nodes.Cast<TreeNode>().Select(n => "1\t" + n.Text));
+				});
+			});
+		}
+
+		[Fact]
+		public void HelpAndF1CallTheHelpEngineAndClosingTheViewerQuitsHelpAndOnlyHides() {
+			Host.Run(host => {
+				Host.WhileSelectOpen(host, select => {
+					CsvTree tree = Host.Field<CsvTree>(select, "treeView");
+					Assert.Equal("", Host.StandardErrorOf(() => Host.Call(select, typeof(Form), "OnHelpRequested", new HelpEventArgs(Cursor.Position))));
+					// Ctrl+Alt+Shift+P in the tree turns private mode on, which gives the help.
+					Host.Call(tree, typeof(Control), "OnKeyDown", new KeyEventArgs(Keys.P | Keys.Control | Keys.Alt | Keys.Shift));
+					string asked = "WinHelp file=\"SampleExplorer.HLP\" command=1 context=1\n";
+					Assert.Equal(asked, Host.StandardErrorOf(() => Host.Field<MenuItem>(select, "menuHelp").PerformClick()));
+					Assert.Equal(asked, Host.StandardErrorOf(() => Host.Call(select, typeof(Form), "OnHelpRequested", new HelpEventArgs(Cursor.Position))));
+				});
+				formView viewer = Connect.Viewer;
+				viewer.Show();
+				Assert.Equal("WinHelp file=\"SampleExplorer.HLP\" command=1 context=1003\n",
+					Host.StandardErrorOf(() => Host.Call(viewer, typeof(Form), "OnHelpRequested", new HelpEventArgs(Cursor.Position))));
+				Assert.Equal("WinHelp file=\"\" command=2 context=0\n", Host.StandardErrorOf(viewer.Close));
+				Assert.False(viewer.Visible);
+				Assert.False(viewer.IsDisposed);
+			});
+		}
+	}
+}
