@@ -7,7 +7,7 @@ namespace Microsoft.Office.Core {
 	public enum MsoControlType { msoControlButton = 1 }
 
 	/// <summary>The host's command bars, found by name.</summary>
-	public class CommandBars : IEnumerable {
+	public class CommandBars {
 		private readonly List<CommandBar> FBars = new List<CommandBar>();
 
 		public CommandBar this[object index] {
@@ -19,8 +19,6 @@ namespace Microsoft.Office.Core {
 			FBars.Add(bar);
 			return bar;
 		}
-
-		public IEnumerator GetEnumerator() { return FBars.GetEnumerator(); }
 	}
 
 	public class CommandBar {
@@ -39,11 +37,10 @@ namespace Microsoft.Office.Core {
 
 		public event System.EventHandler Changed;
 
-		/// <summary>Adds a button at the end of the bar (Before missing) or before the given position (1 first).</summary>
+		/// <summary>Adds a button at the end of the bar.</summary>
 		public CommandBarControl Add(object Type, object Id, object Parameter, object Before, object Temporary) {
 			CommandBarControl control = new CommandBarControl(this);
-			if (Before is int) FControls.Insert((int)Before - 1, control);
-			else FControls.Add(control);
+			FControls.Add(control);
 			OnChanged();
 			return control;
 		}
@@ -56,8 +53,6 @@ namespace Microsoft.Office.Core {
 		internal void OnChanged() {
 			if (Changed != null) Changed(this, System.EventArgs.Empty);
 		}
-
-		public int Count { get { return FControls.Count; } }
 
 		public IEnumerator<CommandBarControl> GetEnumerator() { return FControls.GetEnumerator(); }
 		IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }

@@ -28,8 +28,6 @@ namespace VisualStudio {
 			FDte.CommandExecuted += command => FLog.AppendText(command + Environment.NewLine);
 		}
 
-		public Dte Dte { get { return FDte; } }
-
 		public CommandBar Tools { get { return ((CommandBars)FDte.CommandBars)["Tools"]; } }
 
 		/// <summary>The button that stands for a control of the Tools bar.</summary>

@@ -15,13 +15,7 @@ Public Class VideoTests
         Using f As New Video.Form1()
             f.Show()
             Assert.Equal("3倍モードで45分, 標準モードで105分録画して下さい", Advise(f, "150", "120"))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub StandardMinutesAreRoundedDown()
-        Using f As New Video.Form1()
-            f.Show()
+            ' Standard minutes are rounded down: (3 × 122 − 151) / 2 = 107.5.
             Assert.Equal("3倍モードで44分, 標準モードで107分録画して下さい", Advise(f, "151", "122"))
         End Using
     End Sub

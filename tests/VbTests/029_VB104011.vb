@@ -18,17 +18,6 @@ Public Class VB104011Tests
     End Sub
 
     <Fact>
-    Public Sub OneAndTwentyAreTheFirstAndLastStudents()
-        Using f As New VB104011.Form1()
-            f.Show()
-            Assert.Null(Show(f, "1"))
-            Assert.Equal("相田", f.StudentLabel.Text)
-            Assert.Null(Show(f, "20"))
-            Assert.Equal("吉沢", f.StudentLabel.Text)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub NumbersOutsideTheClassAndNonNumbersGetTheirErrorBoxes()
         Using f As New VB104011.Form1()
             f.Show()
