@@ -43,15 +43,19 @@ Friend Module FormDriver
 
     ''' <summary>
     ''' Runs an action that shows a file dialog, and chooses the file at path in it once the dialog
-    ''' lists it (Mono's dialog hangs when accepted while it is still reading the folder).
+    ''' has listed it for a while (Mono's dialog hangs when accepted while it is still reading the
+    ''' folder).
     ''' </summary>
     Sub ChooseFile(ByVal action As Action, ByVal path As String)
         Dim chooser As New Timer() With {.Interval = 50}
+        Dim listed As Integer = 0
         AddHandler chooser.Tick,
             Sub()
                 For Each dialog As Form In Application.OpenForms
                     Dim listing = If(dialog.GetType().Name = "DialogForm", dialog.Controls.OfType(Of ListView)().FirstOrDefault(), Nothing)
                     If listing IsNot Nothing AndAlso listing.Items.Cast(Of ListViewItem)().Any(Function(i) i.Text = IO.Path.GetFileName(path)) Then
+                        listed += 1
+                        If listed < 10 Then Exit For
                         chooser.Stop()
                         dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
                         dialog.AcceptButton.PerformClick()
