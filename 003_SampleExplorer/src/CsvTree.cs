@@ -135,7 +135,7 @@ namespace SampleExplorer{
 			}
 			//	ファイルからIndexに格納してくる。
 			for( int i = file.Count - 1; i > 0; i-- ){
-				readTxt = file[i].ToString();
+				readTxt = Csv.RemoveEnd( file[i].ToString(), "\n" );
                     if( CsvNode.IsComment( readTxt ) ){
 						//	コメント行は読み飛ばす
 					}else if( CsvNode.IsFormat( readTxt ) ){

@@ -147,7 +147,7 @@ namespace SampleExplorer{
 					// line yields illegalValue.
 					string[] value = Csv.ToStrings( this[idx].ToString(), equalChar );
 					if( value.Length == 2 ){
-						return value[1];
+						return Csv.RemoveEnd( value[1], "\n" );
 					}
 				}
 			}catch{
@@ -163,9 +163,9 @@ namespace SampleExplorer{
 				if( idx == -1 ){
 					// A new key is appended; an existing key's line is replaced where it is, so
 					// file order is kept.
-					this.Add( key + equalChar + data );
+					this.Add( key + equalChar + data + "\n" );
 				}else{
-					this[idx] = key + equalChar + data;
+					this[idx] = key + equalChar + data + "\n";
 				}
 			}catch{
 				Dlgs.Err("at myParameter.SetValue() : " + key);

@@ -26,7 +26,7 @@ namespace SampleExplorerTests {
 				Host.WhileSelectOpen(host, select => {
 					Assert.Equal("サンプルエクスプローラー", select.Text);
 					CsvTree tree = Host.Field<CsvTree>(select, "treeView");
-					Assert.Equal(new[] { Inc.noFileAdvice }, tree.Nodes.Cast<TreeNode>().Select(n => "1\t" + n.Text));
+					Assert.Equal(new[] { Inc.noFileAdvice }, tree.Nodes.Cast<TreeNode>().Select(n => "1\t" + n.Text + "\n"));
 				});
 			});
 		}
