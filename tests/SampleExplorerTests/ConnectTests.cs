@@ -35,12 +35,11 @@ namespace SampleExplorerTests {
 		public void HelpAndF1CallTheHelpEngineAndClosingTheViewerQuitsHelpAndOnlyHides() {
 			Host.Run(host => {
 				Host.WhileSelectOpen(host, select => {
-					CsvTree tree = Host.Field<CsvTree>(select, "treeView");
 					Assert.Equal("", Host.StandardErrorOf(() => Host.Call(select, typeof(Form), "OnHelpRequested", new HelpEventArgs(Cursor.Position))));
 					// Ctrl+Alt+Shift+P in the tree turns private mode on, which gives the help.
-					Host.Call(tree, typeof(Control), "OnKeyDown", new KeyEventArgs(Keys.P | Keys.Control | Keys.Alt | Keys.Shift));
+					Host.SwitchPrivateMode(select);
 					string asked = "WinHelp file=\"SampleExplorer.HLP\" command=1 context=1\n";
-					Assert.Equal(asked, Host.StandardErrorOf(() => Host.Field<MenuItem>(select, "menuHelp").PerformClick()));
+					Assert.Equal(asked, Host.StandardErrorOf(() => Host.Item(select, "menuHelp").PerformClick()));
 					Assert.Equal(asked, Host.StandardErrorOf(() => Host.Call(select, typeof(Form), "OnHelpRequested", new HelpEventArgs(Cursor.Position))));
 				});
 				formView viewer = Connect.Viewer;

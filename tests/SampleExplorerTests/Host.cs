@@ -19,6 +19,8 @@ namespace SampleExplorerTests {
 			return (T)owner.GetType().GetField(name, BindingFlags.NonPublic | BindingFlags.Instance).GetValue(owner);
 		}
 
+		public static MenuItem Item(Form form, string name) { return Field<MenuItem>(form, name); }
+
 		public static void Call(object owner, Type declaring, string method, params object[] args) {
 			declaring.GetMethod(method, BindingFlags.NonPublic | BindingFlags.Instance).Invoke(owner, args);
 		}
@@ -108,11 +110,24 @@ namespace SampleExplorerTests {
 			return folder;
 		}
 
+		/// <summary>The samples' tree as Outline gives it.</summary>
+		public const string SamplesOutline = "基本(フォーム,こんにちは),応用(サブ(フォーム2))";
+
+		/// <summary>Opens the select window with the samples' definition file loaded.</summary>
+		public static void WithSamples(Action<VisualStudio.HostForm, formSelect, CsvTree, string> test) {
+			string folder = Samples();
+			Run(host => WhileSelectOpen(host, select => {
+				select.FromFile(Path.Combine(folder, "list.dat"));
+				test(host, select, Field<CsvTree>(select, "treeView"), folder);
+			}));
+		}
+
 		/// <summary>The tree as "text(children),...".</summary>
 		public static string Outline(TreeNodeCollection nodes) {
 			return string.Join(",", nodes.Cast<TreeNode>().Select(n => n.Text + (n.Nodes.Count > 0 ? "(" + Outline(n.Nodes) + ")" : "")));
 		}
 
+		/// <summary>The tree's node with that text, at any level.</summary>
 		public static CsvNode Node(TreeView tree, string text) {
 			Func<TreeNodeCollection, IEnumerable<TreeNode>> all = null;
 			all = nodes => nodes.Cast<TreeNode>().SelectMany(n => new[] { n }.Concat(all(n.Nodes)));

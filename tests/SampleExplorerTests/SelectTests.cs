@@ -7,19 +7,6 @@ using Xunit;
 
 namespace SampleExplorerTests {
 	public class SelectTests {
-		const string Outline = "基本(フォーム,こんにちは),応用(サブ(フォーム2))";
-
-		/// <summary>Opens the select window with the samples' definition file loaded.</summary>
-		static void WithSamples(Action<VisualStudio.HostForm, formSelect, CsvTree, string> test) {
-			string folder = Host.Samples();
-			Host.Run(host => Host.WhileSelectOpen(host, select => {
-				select.FromFile(Path.Combine(folder, "list.dat"));
-				test(host, select, Host.Field<CsvTree>(select, "treeView"), folder);
-			}));
-		}
-
-		static MenuItem Item(formSelect select, string name) { return Host.Field<MenuItem>(select, name); }
-
 		static string Log(VisualStudio.HostForm host) { return Host.Field<TextBox>(host, "FLog").Text; }
 
 		[Fact]
@@ -27,8 +14,8 @@ namespace SampleExplorerTests {
 			string folder = Host.Samples();
 			Host.Run(host => Host.WhileSelectOpen(host, select => {
 				Host.Field<OpenFileDialog>(select, "dlgOpen").InitialDirectory = folder;
-				Assert.Empty(Host.Answering(Item(select, "menuLoad").PerformClick, Path.Combine(folder, "list.dat")));
-				Assert.Equal(Outline, Host.Outline(Host.Field<CsvTree>(select, "treeView").Nodes));
+				Assert.Empty(Host.Answering(Host.Item(select, "menuLoad").PerformClick, Path.Combine(folder, "list.dat")));
+				Assert.Equal(Host.SamplesOutline, Host.Outline(Host.Field<CsvTree>(select, "treeView").Nodes));
 				Assert.Equal("6", Host.Field<StatusBarPanel>(select, "pnlCount").Text);
 			}));
 		}
@@ -41,36 +28,36 @@ namespace SampleExplorerTests {
 			Host.Run(host => Host.WhileSelectOpen(host, select => {
 				Host.Field<OpenFileDialog>(select, "dlgOpen").InitialDirectory = folder;
 				Assert.Equal(new[] { "エラー: 指定のファイルは、サンプルリストの形式と異なります。", "エラー: フォーマットエラーです。\n\n →　0\ty" },
-					Host.Answering(Item(select, "menuLoad").PerformClick,
+					Host.Answering(Host.Item(select, "menuLoad").PerformClick,
 						Path.Combine(folder, "other.dat"), DialogResult.OK, Path.Combine(folder, "nolevel.dat"), DialogResult.OK, Path.Combine(folder, "list.dat")));
-				Assert.Equal(Outline, Host.Outline(Host.Field<CsvTree>(select, "treeView").Nodes));
+				Assert.Equal(Host.SamplesOutline, Host.Outline(Host.Field<CsvTree>(select, "treeView").Nodes));
 			}));
 		}
 
 		[Fact]
 		public void TheViewMenuExpandsAndCollapsesAllOrTheSelectedNodeWhereItApplies() {
-			WithSamples((host, select, tree, folder) => {
-				MenuItem expand = Item(select, "menuSelExpand"), collapse = Item(select, "menuSelCollapse");
+			Host.WithSamples((host, select, tree, folder) => {
+				MenuItem expand = Host.Item(select, "menuSelExpand"), collapse = Host.Item(select, "menuSelCollapse");
 				CsvNode applied = Host.Node(tree, "応用");
 				tree.SelectedNode = applied;
-				Host.Popup(Item(select, "menuOption"));
+				Host.Popup(Host.Item(select, "menuOption"));
 				Assert.Equal(new[] { true, false }, new[] { expand.Enabled, collapse.Enabled });
 				expand.PerformClick();
-				Host.Popup(Item(select, "menuOption"));
+				Host.Popup(Host.Item(select, "menuOption"));
 				Assert.Equal(new[] { false, true }, new[] { expand.Enabled, collapse.Enabled });
 				collapse.PerformClick();
 				Assert.False(applied.IsExpanded);
 
-				Item(select, "menuExpand").PerformClick();
+				Host.Item(select, "menuExpand").PerformClick();
 				Assert.True(Host.Node(tree, "基本").IsExpanded && Host.Node(tree, "サブ").IsExpanded);
-				Item(select, "menuCollapse").PerformClick();
+				Host.Item(select, "menuCollapse").PerformClick();
 				Assert.False(Host.Node(tree, "基本").IsExpanded || applied.IsExpanded);
 			});
 		}
 
 		[Fact]
 		public void EnterTogglesANodeAndOnASampleActsAsADoubleClick() {
-			WithSamples((host, select, tree, folder) => {
+			Host.WithSamples((host, select, tree, folder) => {
 				CsvNode applied = Host.Node(tree, "応用");
 				tree.SelectedNode = applied;
 				KeyPressEventArgs enter = new KeyPressEventArgs('\r');
@@ -89,11 +76,11 @@ namespace SampleExplorerTests {
 
 		[Fact]
 		public void OpenProjectSendsTheSamplesSolutionToTheHostAndClosesTheWindowAndIsOffOnAHeading() {
-			WithSamples((host, select, tree, folder) => {
-				MenuItem run = Item(select, "menuExecute"), open = Item(select, "menuOpenProject");
+			Host.WithSamples((host, select, tree, folder) => {
+				MenuItem run = Host.Item(select, "menuExecute"), open = Host.Item(select, "menuOpenProject");
 				tree.SelectedNode = Host.Node(tree, "基本");
 				Host.Popup(run);
-				Assert.False(open.Enabled || Item(select, "menuOpenViewer").Enabled);
+				Assert.False(open.Enabled || Host.Item(select, "menuOpenViewer").Enabled);
 				tree.SelectedNode = Host.Node(tree, "こんにちは");
 				Host.Popup(run);
 				Assert.True(open.Enabled);
@@ -105,32 +92,32 @@ namespace SampleExplorerTests {
 
 		[Fact]
 		public void PrivateModeShowsTheRunMenuAndTheDoubleClickChoiceAndLeavingItResetsTheChoiceToTheProject() {
-			WithSamples((host, select, tree, folder) => {
-				MenuItem[] parts = new[] { "menuExecute", "menuHelp", "menuDblClk", "menuPrivate" }.Select(name => Item(select, name)).ToArray();
+			Host.WithSamples((host, select, tree, folder) => {
+				MenuItem[] parts = new[] { "menuExecute", "menuHelp", "menuDblClk", "menuPrivate" }.Select(name => Host.Item(select, name)).ToArray();
 				StatusBar bar = Host.Field<StatusBar>(select, "barStatus");
 				Assert.False(parts.Any(item => item.Visible) || bar.Visible);
 				Host.SwitchPrivateMode(select);
-				Assert.True(parts.All(item => item.Visible) && bar.Visible && Item(select, "menuPrivate").Checked);
+				Assert.True(parts.All(item => item.Visible) && bar.Visible && Host.Item(select, "menuPrivate").Checked);
 
-				Item(select, "menuDblclkCode").PerformClick();
-				Assert.False(Item(select, "menuDblclkProj").Checked);
+				Host.Item(select, "menuDblclkCode").PerformClick();
+				Assert.False(Host.Item(select, "menuDblclkProj").Checked);
 				tree.SelectedNode = Host.Node(tree, "フォーム");
 				Host.Call(tree, typeof(Control), "OnDoubleClick", EventArgs.Empty);
 				Assert.Equal("Form1.cs : " + Path.Combine(folder, "Forms01"), Connect.Viewer.Text);
 				Assert.True(Connect.Viewer.Visible && select.Visible);
 				Assert.Equal("", Log(host));
 
-				Item(select, "menuPrivate").PerformClick();
+				Host.Item(select, "menuPrivate").PerformClick();
 				Assert.False(parts.Any(item => item.Visible) || bar.Visible);
-				Assert.True(Item(select, "menuDblclkProj").Checked);
+				Assert.True(Host.Item(select, "menuDblclkProj").Checked);
 			});
 		}
 
 		[Fact]
 		public void ARightClickSelectsTheNodeForTheContextMenuOfCopiedItemsAndHintsAndTooltipsFollowTheMouse() {
-			WithSamples((host, select, tree, folder) => {
+			Host.WithSamples((host, select, tree, folder) => {
 				Host.SwitchPrivateMode(select);
-				Item(select, "menuExpand").PerformClick();
+				Host.Item(select, "menuExpand").PerformClick();
 				CsvNode hello = Host.Node(tree, "こんにちは");
 				MouseEventArgs onHello = new MouseEventArgs(MouseButtons.Right, 1, hello.Bounds.X + 2, hello.Bounds.Y + 2, 0);
 				Host.Call(tree, typeof(Control), "OnMouseDown", onHello);
@@ -146,7 +133,7 @@ namespace SampleExplorerTests {
 				menu.MenuItems[1].PerformClick();
 				Assert.Equal("Form1.cs : " + Path.Combine(folder, "Hello"), Connect.Viewer.Text);
 
-				Item(select, "menuLoad").PerformSelect();
+				Host.Item(select, "menuLoad").PerformSelect();
 				Assert.Equal("サンプルの構成が書かれたデータファイルを指定します。", select.Hint);
 				Host.Call(tree, typeof(Control), "OnMouseMove", onHello);
 				Assert.Equal("ダブルクリックでサンプルまたはインスタントビューを開きます。", select.Hint);

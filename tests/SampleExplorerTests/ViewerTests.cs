@@ -7,17 +7,12 @@ using Xunit;
 
 namespace SampleExplorerTests {
 	public class ViewerTests {
-		static MenuItem Item(Form form, string name) { return Host.Field<MenuItem>(form, name); }
-
 		[Fact]
 		public void ViewCodeOpensTheSamplesForm1InTheViewerWhichLoadsCopiesSelectsWrapsAndShowsTheCaret() {
-			string folder = Host.Samples();
-			string other = Path.Combine(folder, "Forms01", "Form1.cs");
-			Host.Run(host => Host.WhileSelectOpen(host, select => {
-				select.FromFile(Path.Combine(folder, "list.dat"));
-				CsvTree tree = Host.Field<CsvTree>(select, "treeView");
+			Host.WithSamples((host, select, tree, folder) => {
+				string other = Path.Combine(folder, "Forms01", "Form1.cs");
 				tree.SelectedNode = Host.Node(tree, "こんにちは");
-				Item(select, "menuOpenViewer").PerformClick();
+				Host.Item(select, "menuOpenViewer").PerformClick();
 				formView viewer = Connect.Viewer;
 				myRichText text = Host.Field<myRichText>(viewer, "textBox");
 				Assert.True(viewer.Visible);
@@ -25,7 +20,7 @@ namespace SampleExplorerTests {
 				Assert.Equal(File.ReadAllLines(Path.Combine(folder, "Hello", "Form1.cs")), text.Lines);
 
 				viewer.Hide();
-				Item(select, "menuView").PerformClick();
+				Host.Item(select, "menuView").PerformClick();
 				Assert.True(viewer.Visible);
 
 				Host.Field<OpenFileDialog>(viewer, "dlgOpen").InitialDirectory = Path.GetDirectoryName(other);
@@ -34,23 +29,23 @@ namespace SampleExplorerTests {
 
 				ContextMenu menu = Host.Field<ContextMenu>(viewer, "menuEdit");
 				Host.Popup(menu);
-				Assert.False(Item(viewer, "menuCopy").Enabled);
-				Item(viewer, "menuSelectAll").PerformClick();
+				Assert.False(Host.Item(viewer, "menuCopy").Enabled);
+				Host.Item(viewer, "menuSelectAll").PerformClick();
 				Host.Popup(menu);
-				Assert.True(Item(viewer, "menuCopy").Enabled);
-				Item(viewer, "menuCopy").PerformClick();
+				Assert.True(Host.Item(viewer, "menuCopy").Enabled);
+				Host.Item(viewer, "menuCopy").PerformClick();
 				Assert.Equal(text.Text, Clipboard.GetText());
 
-				Item(viewer, "menuWordWrap").PerformClick();
-				Item(viewer, "menuRightToLeft").PerformClick();
-				Assert.True(text.WordWrap && Item(viewer, "menuWordWrap").Checked);
-				Assert.True(text.RightToLeft == RightToLeft.Yes && Item(viewer, "menuRightToLeft").Checked);
-				Item(viewer, "menuWordWrap").PerformClick();
-				Assert.False(text.WordWrap || Item(viewer, "menuWordWrap").Checked);
+				Host.Item(viewer, "menuWordWrap").PerformClick();
+				Host.Item(viewer, "menuRightToLeft").PerformClick();
+				Assert.True(text.WordWrap && Host.Item(viewer, "menuWordWrap").Checked);
+				Assert.True(text.RightToLeft == RightToLeft.Yes && Host.Item(viewer, "menuRightToLeft").Checked);
+				Host.Item(viewer, "menuWordWrap").PerformClick();
+				Assert.False(text.WordWrap || Host.Item(viewer, "menuWordWrap").Checked);
 
 				text.Select(text.Lines[0].Length + 1 + 3, 0);
 				Assert.Equal("2 行／4 桁", Host.Field<StatusBarPanel>(viewer, "pnlPos").Text);
-			}));
+			});
 		}
 
 		[Fact]
@@ -81,21 +76,21 @@ namespace SampleExplorerTests {
 					Host.WhileSelectOpen(host, select => {
 						select.FromFile(Path.Combine(folder, "list.dat"));
 						Host.SwitchPrivateMode(select);
-						Item(select, "menuDblclkCode").PerformClick();
+						Host.Item(select, "menuDblclkCode").PerformClick();
 						select.Bounds = selectBounds;
 					});
 					formView viewer = Connect.Viewer;
 					viewer.Show();
 					viewer.Bounds = viewerBounds;
-					Item(viewer, "menuWordWrap").PerformClick();
-					Item(viewer, "menuRightToLeft").PerformClick();
+					Host.Item(viewer, "menuWordWrap").PerformClick();
+					Host.Item(viewer, "menuRightToLeft").PerformClick();
 					Host.Field<OpenFileDialog>(viewer, "dlgOpen").FilterIndex = 4;
 				});
 				Host.Run(host => {
 					Host.WhileSelectOpen(host, select => {
 						Assert.Equal(selectBounds, select.Bounds);
-						Assert.True(Item(select, "menuPrivate").Checked && Item(select, "menuDblclkCode").Checked);
-						Assert.Equal("基本(フォーム,こんにちは),応用(サブ(フォーム2))", Host.Outline(Host.Field<CsvTree>(select, "treeView").Nodes));
+						Assert.True(Host.Item(select, "menuPrivate").Checked && Host.Item(select, "menuDblclkCode").Checked);
+						Assert.Equal(Host.SamplesOutline, Host.Outline(Host.Field<CsvTree>(select, "treeView").Nodes));
 					});
 					formView viewer = Connect.Viewer;
 					viewer.Show();
