@@ -15,8 +15,8 @@ Public Class OverForm
     End Sub
 
     Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
-        '閉じるボタンをクリックで自分自身を破棄
-        Me.Dispose()
+        '閉じるボタンをクリックで自分自身を閉じる
+        Me.Close()
     End Sub
 
     Private Sub OverForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -48,8 +48,8 @@ Public Class RankForm
     End Sub
 
     Private Sub GoButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoButton.Click
-        '閉じるボタンが押されたときに自分自身を破棄
-        Me.Dispose()
+        '閉じるボタンが押されたときに自分自身を閉じる
+        Me.Close()
     End Sub
 
     ''' <summary>

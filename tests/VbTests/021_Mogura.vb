@@ -77,6 +77,7 @@ Public Class MoguraTests
             helper.Dispose()
         End Try
         Assert.Equal(steps.Length, handled.Count)
+        Assert.True(f.Enabled)
     End Sub
 
     <Fact>
@@ -215,6 +216,7 @@ Public Class MoguraTests
             helper.Dispose()
         End Try
         Assert.NotNull(seen)
+        Assert.True(f.Enabled)
     End Sub
 
 End Class
