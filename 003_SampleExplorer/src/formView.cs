@@ -185,6 +185,7 @@ namespace SampleExplorer {
 			this.menuSelectAll.Index = 4;
 			this.menuSelectAll.Text = "すべて選択(&A)";
 			this.menuSelectAll.Click += new System.EventHandler(this.menuSelectAll_Click);
+			this.menuSelectAll.Select += new System.EventHandler(this.menu_Select);
 			// 
 			// menuItem3
 			// 

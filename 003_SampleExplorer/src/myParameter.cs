@@ -24,16 +24,17 @@ namespace SampleExplorer{
 			Clear();
 			try{
 				string readTxt = "";
-				System.IO.StreamReader rs = 
-						 new System.IO.StreamReader( fileName, System.Text.Encoding.Default) ;
-				while( ( readTxt = rs.ReadLine() ) != null ){
-					if( addCr ){
-						this.Add( readTxt + "\n" );
-					}else{
-						this.Add( readTxt );
-					}
-				} 
-				rs.Close();
+				using( System.IO.StreamReader rs = 
+						 new System.IO.StreamReader( fileName, System.Text.Encoding.Default) ){
+					while( ( readTxt = rs.ReadLine() ) != null ){
+						if( addCr ){
+							this.Add( readTxt + "\n" );
+						}else{
+							this.Add( readTxt );
+						}
+					} 
+					rs.Close();
+				}
 				// The check runs after the whole file is loaded. If the user answers No, the
 				// method returns false but the lines stay in the list.
 				if( binChk && IsBinary() ){
@@ -51,13 +52,14 @@ namespace SampleExplorer{
 
 		public bool ToFile( string fileName, bool showErr ){
 			try{
-				System.IO.StreamWriter ws =  
-						 new System.IO.StreamWriter( fileName, false, System.Text.Encoding.Default ) ;
-				foreach( string str in this ){
-					// Entries are written as they are, with no line end added.
-					ws.Write( str );
+				using( System.IO.StreamWriter ws =  
+						 new System.IO.StreamWriter( fileName, false, System.Text.Encoding.Default ) ){
+					foreach( string str in this ){
+						// Entries are written as they are, with no line end added.
+						ws.Write( str );
+					}
+					ws.Close();
 				}
-				ws.Close();
 				return true;
 			}catch{
 				if( showErr ){

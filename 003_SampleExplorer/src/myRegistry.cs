@@ -57,6 +57,10 @@ namespace SampleExplorer
 			}catch{
 				Dlgs.RunTimeErr("myRegistry.GetObject() : " + keyName);
 				return illegalValue;
+			}finally{
+				if( rko != null ){
+					rko.Close();
+				}
 			}
 		}
 

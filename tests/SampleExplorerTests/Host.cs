@@ -154,6 +154,8 @@ namespace SampleExplorerTests {
 			finally {
 				if (made) Registry.CurrentUser.DeleteSubKeyTree(Inc.keyOfRegistry);
 				else {
+					// Opened anew: under Mono the add-in's closing of the key closes it for every holder.
+					key = Registry.CurrentUser.OpenSubKey(Inc.keyOfRegistry, true);
 					foreach (string name in key.GetValueNames()) key.DeleteValue(name);
 					foreach (KeyValuePair<string, object> value in kept) key.SetValue(value.Key, value.Value);
 				}
