@@ -16,7 +16,10 @@ Partial Public Class Form1
 	End Sub
 
 	Private Sub GoButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoButton.Click
-		' CDbl throws on empty or non-numeric text.
+		If Not IsNumeric(Me.RadiusTextBox.Text) Then
+			MessageLabel.Text = "数値を入力してください"
+			Exit Sub
+		End If
 		Dim r As Double = CDbl(Me.RadiusTextBox.Text)
 		' Rounds half up to one decimal, e.g. r=1: 41.89+0.5 floors to 42, giving 4.2.
 		Dim v As Double = Math.Floor(4 / 3 * r ^ 3 * Math.PI * 10 + 0.5) / 10

@@ -9,6 +9,9 @@ Public Class VB102061Tests
             f.RadiusTextBox.Text = "1"
             f.GoButton.PerformClick()
             Assert.Equal("半径1の球の体積は4.2です", f.MessageLabel.Text)
+            f.RadiusTextBox.Text = ""
+            f.GoButton.PerformClick()
+            Assert.Equal("数値を入力してください", f.MessageLabel.Text)
         End Using
     End Sub
 
