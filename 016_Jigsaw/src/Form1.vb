@@ -40,7 +40,8 @@ Public Class Form1
         DrawFrame()                     'フレームを描く
         For Each pic In CellPictureBox
             'フォームの大きさでランダムなpointを作る
-            pic.Location = New Point(Rnd.Next(ClientSize.Width - pic.Width - 4) + 2, Rnd.Next(ClientSize.Height - pic.Height - 4) + 2)
+            ' A piece larger than the form gets a range of 0 and is placed at the corner.
+            pic.Location = New Point(Rnd.Next(Math.Max(ClientSize.Width - pic.Width - 4, 0)) + 2, Rnd.Next(Math.Max(ClientSize.Height - pic.Height - 4, 0)) + 2)
             pic.BringToFront()
         Next
     End Sub
@@ -120,6 +121,7 @@ Public Class Form1
                 CellPictureBox(i1).Size = New Size(Width, Height)
             End If
             '大きさの領域のBitmapを作る
+            If CellPictureBox(i1).Image IsNot Nothing Then CellPictureBox(i1).Image.Dispose()
             CellPictureBox(i1).Image = New Bitmap(CellPictureBox(i1).ClientRectangle.Width, CellPictureBox(i1).ClientRectangle.Height)
             'コマに描くためのGraphicsオブジェクト作成
             g = Graphics.FromImage(CellPictureBox(i1).Image)
@@ -130,15 +132,15 @@ Public Class Form1
             g.DrawImage(MainPictureBox.Image, r1, r2, GraphicsUnit.Pixel)
             If Border Then
                 '枠があるなら線を描く
-                g.DrawRectangle(New Pen(Color.Black), New Rectangle(0, 0, Width, Height))
+                g.DrawRectangle(Pens.Black, New Rectangle(0, 0, Width, Height))
             Else
                 ' Without borders, only the top row gets a top line and the left column a left
                 ' line. The frame image supplies the right and bottom edges.
                 If i1 < XDiv Then
-                    g.DrawLine(New Pen(Color.Black), 0, 0, Width, 0)
+                    g.DrawLine(Pens.Black, 0, 0, Width, 0)
                 End If
                 If i1 Mod XDiv = 0 Then
-                    g.DrawLine(New Pen(Color.Black), 0, 0, 0, Height)
+                    g.DrawLine(Pens.Black, 0, 0, 0, Height)
                 End If
             End If
 
@@ -175,7 +177,9 @@ Public Class Form1
         Try
             If OpenFileDialog1.ShowDialog = DialogResult.OK Then
                 'オリジナル画像
-                MainPictureBox.Image = Image.FromFile(OpenFileDialog1.FileName)
+                Dim picture As Image = Image.FromFile(OpenFileDialog1.FileName)
+                MainPictureBox.Image.Dispose()
+                MainPictureBox.Image = picture
                 ' Sets the flag opposite to the request so the next DrawCell call is not
                 ' skipped and the pieces are cut from the new image.
                 IsBorder = False    'コマに枠を付けるフラグ
@@ -211,8 +215,8 @@ Public Class Form1
         Dim g As Graphics
 
         'フレームの大きさ
-        FramePictureBox.Width = (MainPictureBox.Width \ XDiv) * XDiv + 1
-        FramePictureBox.Height = (MainPictureBox.Height \ YDiv) * YDiv + 1
+        FramePictureBox.Width = (MainPictureBox.Image.Width \ XDiv) * XDiv + 1
+        FramePictureBox.Height = (MainPictureBox.Image.Height \ YDiv) * YDiv + 1
 
         'フレームの位置(X)
         Dim x As Integer = ((ClientSize.Width - FramePictureBox.Width) \ 2)
@@ -230,13 +234,14 @@ Public Class Form1
         FramePictureBox.Location = New Point(x, y)
 
         'フレームをMainPictureBoxより1大きくして、出来たBitMapを各コマの描画により真ん中を削り取る感じ
+        If FramePictureBox.Image IsNot Nothing Then FramePictureBox.Image.Dispose()
         FramePictureBox.Image = New Bitmap(FramePictureBox.ClientRectangle.Width, _
                                            FramePictureBox.ClientRectangle.Height)
         'Bitmapを図形などを描く為のGraphicsオブジェクトに変換
         g = Graphics.FromImage(FramePictureBox.Image)
-        g.FillRectangle(New SolidBrush(Color.White), _
+        g.FillRectangle(Brushes.White, _
                          New Rectangle(0, 0, FramePictureBox.Image.Width, FramePictureBox.Image.Height))
-        g.DrawRectangle(New Pen(Color.Black), _
+        g.DrawRectangle(Pens.Black, _
                          New Rectangle(0, 0, FramePictureBox.Image.Width - 1, FramePictureBox.Image.Height - 1))
         g.Dispose()
     End Sub

@@ -67,10 +67,14 @@ Public Class JigsawTests
         Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Dim picture = Path.Combine(folder, "picture.png")
         Dim text = Path.Combine(folder, "text.png")
+        Dim photo = Path.Combine(folder, "photo.png")
         Directory.CreateDirectory(folder)
         Try
             Using image As New Bitmap(200, 160)
                 image.Save(picture, Imaging.ImageFormat.Png)
+            End Using
+            Using image As New Bitmap(3200, 2400)
+                image.Save(photo, Imaging.ImageFormat.Png)
             End Using
             File.WriteAllText(text, "no image")
             Using f As New Jigsaw.Form1()
@@ -79,11 +83,17 @@ Public Class JigsawTests
                 ChooseFile(Sub() f.OpenMenuItem.PerformClick(), picture)
                 Assert.Equal(New Size(200, 160), f.MainPictureBox.Image.Size)
                 Assert.Equal(New Size(41, 41), Pieces(f)(0).Size)
+                Assert.Equal(New Size(201, 161), f.FramePictureBox.Size)
                 Assert.False(f.IsComplete())
 
                 Dim box = MessageBoxOf(Sub() ChooseFile(Sub() f.OpenMenuItem.PerformClick(), text))
                 Assert.StartsWith("ジグソーパズル: ファイルの読み込みに失敗しました", box)
                 Assert.Equal(New Size(200, 160), f.MainPictureBox.Image.Size)
+
+                ' Pieces larger than the window are shuffled too.
+                Assert.Null(MessageBoxOf(Sub() ChooseFile(Sub() f.OpenMenuItem.PerformClick(), photo)))
+                f.ShuffleMenuItem.PerformClick()
+                Assert.Equal(New Size(641, 601), Pieces(f)(0).Size)
 
                 f.ExitMenuItem.PerformClick()
                 Assert.True(f.IsDisposed)
