@@ -19,13 +19,21 @@ Public Class Form1
     ''' </summary>
     Private Sub GoButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoButton.Click
 
+        If Not IsNumeric(ProgramTextBox.Text) Or Not IsNumeric(TapeTextBox.Text) Then
+            MessageLabel.Text = "数値を入力してください"
+            Exit Sub
+        End If
         'ベースサイズ(LP(エルピー)で計算)
         Dim program As Double = CDbl(ProgramTextBox.Text)
-        ' CDbl throws on empty or non-numeric text.
         Dim tape As Double = CDbl(TapeTextBox.Text)
+        ' 3倍モードでも入らない番組は録画できない
+        If program > 3 * tape Then
+            MessageLabel.Text = "テープの長さが足りません"
+            Exit Sub
+        End If
 
-        'ベースサイズ-テープのサイズ = 縮めた分の時間
-        Dim sito As Integer = CInt(Math.Floor((3 * tape - program) / 2))
+        'ベースサイズ-テープのサイズ = 縮めた分の時間 (テープに収まる番組は全部標準モード)
+        Dim sito As Integer = CInt(Math.Min(program, Math.Floor((3 * tape - program) / 2)))
         '番組のサイズ - 縮めた分の時間
         Dim Zoutai As Integer = CInt(program - sito)
 
