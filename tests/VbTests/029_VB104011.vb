@@ -23,6 +23,7 @@ Public Class VB104011Tests
             f.Show()
             Assert.Equal("生徒名の表示: 1から20の出席番号を入力してください", Show(f, "0"))
             Assert.Equal("生徒名の表示: 1から20の出席番号を入力してください", Show(f, "21"))
+            Assert.Equal("生徒名の表示: 1から20の出席番号を入力してください", Show(f, "12345678901"))
             Assert.Equal("生徒名の表示: 数値を入力してください", Show(f, "x"))
             Assert.Equal("", f.StudentLabel.Text)
         End Using
