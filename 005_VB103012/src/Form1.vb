@@ -18,8 +18,8 @@ Inherits System.Windows.Forms.Form
 
 	Private Sub GoButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoButton.Click
 		If IsNumeric(YearTextBox.Text) Then
-			Dim intYear As Integer
-			intYear = CType(YearTextBox.Text, Integer)
+			Dim intYear As Double
+			intYear = Math.Round(CDbl(YearTextBox.Text))
 			' And binds tighter than Or, so 1900 is not a leap year while 2000 is.
 			If (intYear Mod 4 = 0) And (intYear Mod 100 <> 0) Or (intYear Mod 400 = 0) Then
 				MessageLabel.Text = (CStr(intYear) & "年はうるう年です")
