@@ -21,7 +21,9 @@ Public Class Form1
         End If
         Path = Path & "Reras.bmp"
         ' Throws if the file is missing or unreadable.
+        Dim old As Image = ReraPictureBox.Image
         ReraPictureBox.Image = Image.FromFile(Path)
+        If old IsNot Nothing Then old.Dispose()
     End Sub
 
     <STAThread()> _
