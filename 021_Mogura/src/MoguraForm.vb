@@ -294,6 +294,7 @@ Public Class MoguraForm
                     HighScores(i).Score = items.GetValue("Score" & i, "0")
                     HighScores(i).Name = items.GetValue("Name" & i, "名無しの権兵衛")
                 Next i
+                items.Close()
             End If
         Catch
             System.Windows.Forms.MessageBox.Show("ハイスコアの読み出しに失敗しました", "もぐらたたき", _
@@ -309,6 +310,7 @@ Public Class MoguraForm
                 items.SetValue("Score" & i, HighScores(i).Score)
                 items.SetValue("Name" & i, HighScores(i).Name)
             Next i
+            items.Close()
         Catch
             System.Windows.Forms.MessageBox.Show("ハイスコアの記録に失敗しました", "もぐらたたき", _
                                 System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)

@@ -7,20 +7,25 @@ Public Class MoguraTests
     ' Spelt as the program spells it: Mono shares a key's values only between equal spellings.
     Private Const KeyPath As String = "Software\\DALDELIN\\MOGURAEX"
 
-    ' Runs a test on an empty high-score list and puts the user's own list back afterwards.
+    ' Runs a test on an empty high-score list and puts the user's own list back afterwards. The
+    ' key is opened anew afterwards: under Mono the program's closing of the key closes it for
+    ' every holder.
     Private Shared Sub WithOwnHighScores(ByVal body As Action)
+        Dim saved As Dictionary(Of String, Object)
         Using key = Registry.CurrentUser.CreateSubKey(KeyPath)
-            Dim saved = key.GetValueNames().ToDictionary(Function(n) n, Function(n) key.GetValue(n))
+            saved = key.GetValueNames().ToDictionary(Function(n) n, Function(n) key.GetValue(n))
             Array.ForEach(key.GetValueNames(), Sub(n) key.DeleteValue(n))
-            Try
-                body()
-            Finally
+        End Using
+        Try
+            body()
+        Finally
+            Using key = Registry.CurrentUser.CreateSubKey(KeyPath)
                 Array.ForEach(key.GetValueNames(), Sub(n) key.DeleteValue(n))
                 For Each pair In saved
                     key.SetValue(pair.Key, pair.Value)
                 Next
-            End Try
-        End Using
+            End Using
+        End Try
     End Sub
 
     ' Raises one Elapsed of a System.Timers.Timer on this thread, as its SynchronizingObject would.
