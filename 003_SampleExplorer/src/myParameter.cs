@@ -33,7 +33,6 @@ namespace SampleExplorer{
 							this.Add( readTxt );
 						}
 					} 
-					rs.Close();
 				}
 				// The check runs after the whole file is loaded. If the user answers No, the
 				// method returns false but the lines stay in the list.
@@ -58,7 +57,6 @@ namespace SampleExplorer{
 						// Entries are written as they are, with no line end added.
 						ws.Write( str );
 					}
-					ws.Close();
 				}
 				return true;
 			}catch{
