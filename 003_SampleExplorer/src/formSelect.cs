@@ -383,7 +383,7 @@ namespace SampleExplorer
 		/// </summary>
 		public string SelectedProjName {
 			get {
-				if (IsTextSelected) return DataFolder + treeView.SelectedFullName + ".sln";
+				if (IsTextSelected) return DataFolder + treeView.SelectedFullName + Inc.extProject;
 				else return "";
 			}
 		}
@@ -394,7 +394,7 @@ namespace SampleExplorer
 		public string SelectedCustName {
 			get {
 				if (IsTextSelected)
-					return DataFolder + treeView.SelectedName + treeView.PathSeparator + "Form1.cs";
+					return DataFolder + treeView.SelectedName + treeView.PathSeparator + Inc.nameOfCustomFile;
 				else
 					return "";
 			}
@@ -437,7 +437,7 @@ namespace SampleExplorer
 				menuItem32.Visible = value;
 				barStatus.Visible = value;
 				menuPrivate.Checked = value;
-				if (value) HelpContext = 1;
+				if (value) HelpContext = Inc.ctxSelectHelp;
 				else {
 					HelpContext = 0;
 					// The double-click submenu is hidden outside private mode, so the choice is
@@ -642,8 +642,8 @@ namespace SampleExplorer
 		public override bool BuildupWindow()
 		{
 			try {
-				// The same slot, 1, is used for both restore (false) and save (true).
-				Connect.Registry.SetWindowPos(this, 1, false);
+				// The same slot is used for both restore (false) and save (true).
+				Connect.Registry.SetWindowPos(this, BCRegistry.idxOfSelectWindow, false);
 				DblclkToProject = Connect.Registry.DblclkToProject;
 				PrivateMode = Connect.Registry.PrivateMode;
 				return base.BuildupWindow();
@@ -658,7 +658,7 @@ namespace SampleExplorer
 		public override void SettleWindow()
 		{
 			try {
-				Connect.Registry.SetWindowPos(this, 1, true);
+				Connect.Registry.SetWindowPos(this, BCRegistry.idxOfSelectWindow, true);
 				Connect.Registry.DblclkToProject = DblclkToProject;
 				Connect.Registry.PrivateMode = PrivateMode;
 				base.SettleWindow();
@@ -709,7 +709,7 @@ namespace SampleExplorer
 		{
 			// An empty tooltip clears it; otherwise the node name is shown as a solution file
 			// name.
-			toolTip.SetToolTip(treeView, (tooltip == "") ? "" : tooltip + ".sln");
+			toolTip.SetToolTip(treeView, (tooltip == "") ? "" : tooltip + Inc.extProject);
 		}
 	}
 }

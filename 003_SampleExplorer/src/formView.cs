@@ -37,7 +37,7 @@ namespace SampleExplorer {
 			InitializeComponent();
 			CanClose = false;
 			HintPanel = pnlHint;
-			HelpContext = 1003;
+			HelpContext = Inc.ctxViewHelp;
 		}
 
 		/// <summary>
@@ -321,7 +321,7 @@ namespace SampleExplorer {
 		/// </summary>
 		public override bool BuildupWindow() {
 			textBox.BackColor = Color.FromKnownColor(KnownColor.Window);
-			Connect.Registry.SetWindowPos(this, 2, false);
+			Connect.Registry.SetWindowPos(this, BCRegistry.idxOfViewWindow, false);
 			dlgOpen.FilterIndex = Connect.Registry.OpenFilterIndex;
 			WordWrap = Connect.Registry.WordWrap;
 			EditRightToLeft = Connect.Registry.RightToLeft;
@@ -332,7 +332,7 @@ namespace SampleExplorer {
 		/// Mirror of BuildupWindow, with the same arguments except the last SetWindowPos flag.
 		/// </summary>
 		public override void SettleWindow() {
-			Connect.Registry.SetWindowPos(this, 2, true);
+			Connect.Registry.SetWindowPos(this, BCRegistry.idxOfViewWindow, true);
 			Connect.Registry.OpenFilterIndex = dlgOpen.FilterIndex;
 			Connect.Registry.WordWrap = WordWrap;
 			Connect.Registry.RightToLeft = EditRightToLeft;
