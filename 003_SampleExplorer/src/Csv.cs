@@ -16,11 +16,11 @@ namespace SampleExplorer {
 		/// A null element throws.
 		/// </summary>
 		public static string[] ToStrings(object[] objs) {
-			Array strs = Array.CreateInstance(System.Type.GetType("System.String"),objs.Length);
+			string[] strs = new string[objs.Length];
 			for(int i = 0;i<objs.Length;i++) {
-				strs.SetValue(objs[i].ToString(),i);
+				strs[i] = objs[i].ToString();
 			}
-			return (string[]) strs;
+			return strs;
 		}
 
 		/// <summary>
@@ -29,11 +29,11 @@ namespace SampleExplorer {
 		public static int[] ToInts(string csv, char sep){
 			string[] strs = ToStrings(csv, sep);
 			try {
-				Array ints = Array.CreateInstance(System.Type.GetType("System.Int32"),strs.Length);
+				int[] ints = new int[strs.Length];
 				for (int i = 0; i < strs.Length; i++) {
-					ints.SetValue(int.Parse(strs[i]), i);
+					ints[i] = int.Parse(strs[i]);
 				}
-				return (int[]) ints;
+				return ints;
 			}
 			catch {
 				return null;

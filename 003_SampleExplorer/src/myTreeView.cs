@@ -69,9 +69,8 @@ namespace SampleExplorer{
 		}
 
 		protected override void OnMouseMove (MouseEventArgs e)	{
-			// Every node is assumed to be a CsvNode. Over empty space GetNodeAt gives null, and
-			// the hint becomes "".
-			CsvNode pNode = (CsvNode)this.GetNodeAt( e.X, e.Y );
+			// Over empty space GetNodeAt gives null, and the hint becomes "".
+			TreeNode pNode = this.GetNodeAt( e.X, e.Y );
 			string hint = this.GetToolTip( pNode );
 			if( FToolTipText != hint ){
 				FToolTipText = hint;
