@@ -8,11 +8,11 @@ namespace SampleExplorer{
 		/// <summary>
 		/// Separates level, text and file name on each line of a definition file.
 		/// </summary>
-		public const char      dataField    =    '\u0009';		//	’TAB'
+		public const char      dataField    =    '\t';		//	’TAB'
 		/// <summary>
 		/// Lines beginning with this character are skipped as comments.
 		/// </summary>
-		public const char      chrComment   =    '\u0040';		//	’@'
+		public const char      chrComment   =    '@';		//	’@'
 		/// <summary>
 		/// The first line of a definition file must equal this text, or the file is rejected.
 		/// </summary>
