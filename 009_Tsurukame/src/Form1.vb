@@ -51,17 +51,16 @@ Public Class Form1
             ' order.
             Animal1 = (AnimalComboBox1.SelectedIndex + 1) * 2
             Animal2 = (AnimalComboBox2.SelectedIndex + 1) * 2
-            ' Number1 counts the second animal: (legs1 × heads − legs) / (legs1 − legs2). For
+            ' Number2 counts the second animal: (legs1 × heads − legs) / (legs1 − legs2). For
             ' example, cranes and turtles with 10 heads and 28 legs give (20 − 28) / (2 − 4) = 4
             ' turtles, and 10 − 4 = 6 cranes.
-            Number1 = (Animal1 * HeadTextBox.Text - LegTextBox.Text) / (Animal1 - Animal2)
-            Number2 = HeadTextBox.Text - Number1
+            Number2 = (Animal1 * HeadTextBox.Text - LegTextBox.Text) / (Animal1 - Animal2)
+            Number1 = HeadTextBox.Text - Number2
             ' A negative or fractional count means no whole mix of the two animals fits.
-            If Number1 < 0.0 Or Number2 < 0.0 Or Not Math.Floor(Number2) = Number2 Or Not Math.Floor(Number1) = Number1 Then
+            If Number2 < 0.0 Or Number1 < 0.0 Or Not Math.Floor(Number1) = Number1 Or Not Math.Floor(Number2) = Number2 Then
                 MessageBox.Show("問題が正しくありません", "鶴亀その他算", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
-                ' Number2 belongs to the first animal and Number1 to the second.
-                MessageLabel.Text = AnimalComboBox1.SelectedItem & "が" & Number2 & "匹 " & AnimalComboBox2.SelectedItem & "が" & Number1 & "匹"
+                MessageLabel.Text = AnimalComboBox1.SelectedItem & "が" & Number1 & "匹 " & AnimalComboBox2.SelectedItem & "が" & Number2 & "匹"
             End If
         End If
     End Sub
