@@ -23,7 +23,7 @@ Public Class Form1
         For i = 0 To XDiv * YDiv - 1
             If CellPictureBox(i) Is Nothing Then
                 wpic = New PictureBox
-                AddHandler wpic.MouseDown, AddressOf Me.PictureBox1_MouseDown
+                AddHandler wpic.MouseDown, AddressOf Me.CellPictureBox_MouseDown
                 Controls.Add(wpic)
                 CellPictureBox(i) = wpic
                 wpic.Name = "PictureBoxs" & i.ToString
@@ -271,7 +271,7 @@ Public Class Form1
         ctrl.Top = e.Y - PointToScreen(New Point(0, 0)).Y - delta.Y
     End Sub
 
-    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub CellPictureBox_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         '枠再描画
         DrawCell(True)
         delta.X = e.X
