@@ -55,7 +55,7 @@ Public Class Form1
     ''' Ticks 1 to 3 show the countdown, tick 4 picks the computer hand, and tick 5 judges and stops
     ''' the timer.
     ''' </summary>
-    Private Sub tmrGame_Tick(sender As Object, e As EventArgs) Handles GameTimer.Tick
+    Private Sub GameTimer_Tick(sender As Object, e As EventArgs) Handles GameTimer.Tick
         Dim rnd = New Random()
         Select Case Tcount
             Case 1
@@ -66,7 +66,7 @@ Public Class Form1
                 PonPictureBox.Visible = True
             Case 4
                 ' Next(3) gives 0, 1 or 2, one per Hand value.
-                ComSelect = Math.Floor(rnd.Next(3))
+                ComSelect = rnd.Next(3)
                 Select Case ComSelect
                     Case Hand.GU
                         ComPictureBox.Image = GuPictureBox.Image
@@ -89,10 +89,9 @@ Public Class Form1
                     Case JudgeType.Lose
                         JudgePictureBox.Image = LosePictureBox.Image
                 End Select
-                ' Score is indexed by JudgeType: 0 draws, 1 wins, 2 losses, the order the label
-                ' reads back.
+                ' Score is indexed by JudgeType: 0 draws, 1 wins, 2 losses.
                 Score(Ans) = Score(Ans) + 1
-                ScoreLabel.Text = Score(1) & "勝" & Score(2) & "敗" & Score(0) & "分"
+                ScoreLabel.Text = Score(JudgeType.Win) & "勝" & Score(JudgeType.Lose) & "敗" & Score(JudgeType.Even) & "分"
                 GameTimer.Enabled = False
         End Select
         Tcount = Tcount + 1
