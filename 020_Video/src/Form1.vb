@@ -33,11 +33,11 @@ Public Class Form1
         End If
 
         'ベースサイズ-テープのサイズ = 縮めた分の時間 (テープに収まる番組は全部標準モード)
-        Dim sito As Integer = CInt(Math.Min(program, Math.Floor((3 * tape - program) / 2)))
+        Dim standard As Integer = CInt(Math.Min(program, Math.Floor((3 * tape - program) / 2)))
         '番組のサイズ - 縮めた分の時間
-        Dim Zoutai As Integer = CInt(program - sito)
+        Dim triple As Integer = CInt(program - standard)
 
-        MessageLabel.Text = "3倍モードで" & Zoutai & "分, " & "標準モードで" & sito & "分録画して下さい"
+        MessageLabel.Text = "3倍モードで" & triple & "分, " & "標準モードで" & standard & "分録画して下さい"
 
     End Sub
 End Class
