@@ -27,16 +27,16 @@ Public Class RankForm
 
         '上位5位までのスコア及び名前を表示
         MyOwner = CType(Owner, MoguraForm)
-        ScoreLabel0.Text = CType(Owner, MoguraForm).HighScores(0).Score & "点"
-        ScoreLabel1.Text = CType(Owner, MoguraForm).HighScores(1).Score & "点"
-        ScoreLabel2.Text = CType(Owner, MoguraForm).HighScores(2).Score & "点"
-        ScoreLabel3.Text = CType(Owner, MoguraForm).HighScores(3).Score & "点"
-        ScoreLabel4.Text = CType(Owner, MoguraForm).HighScores(4).Score & "点"
-        NameLabel0.Text = CType(Owner, MoguraForm).HighScores(0).Name
-        NameLabel1.Text = CType(Owner, MoguraForm).HighScores(1).Name
-        NameLabel2.Text = CType(Owner, MoguraForm).HighScores(2).Name
-        NameLabel3.Text = CType(Owner, MoguraForm).HighScores(3).Name
-        NameLabel4.Text = CType(Owner, MoguraForm).HighScores(4).Name
+        ScoreLabel0.Text = MyOwner.HighScores(0).Score & "点"
+        ScoreLabel1.Text = MyOwner.HighScores(1).Score & "点"
+        ScoreLabel2.Text = MyOwner.HighScores(2).Score & "点"
+        ScoreLabel3.Text = MyOwner.HighScores(3).Score & "点"
+        ScoreLabel4.Text = MyOwner.HighScores(4).Score & "点"
+        NameLabel0.Text = MyOwner.HighScores(0).Name
+        NameLabel1.Text = MyOwner.HighScores(1).Name
+        NameLabel2.Text = MyOwner.HighScores(2).Name
+        NameLabel3.Text = MyOwner.HighScores(3).Name
+        NameLabel4.Text = MyOwner.HighScores(4).Name
 
         '上位5位以内にランクインした場合のみテキストボックスを表示
         NameTextBox.Visible = Mode
