@@ -42,7 +42,7 @@ Public Class Form1
 		' card still has one partner.
 		For i = 0 To 15
 			j = Cards(i)
-			k = Math.Floor(MyRandom.Next(16))
+			k = MyRandom.Next(16)
 			Cards(i) = Cards(k)
 			Cards(k) = j
 		Next
