@@ -367,12 +367,15 @@ namespace SampleExplorer
 			treeView.AutoExpand();
 
 			// プライベートモード
-			if (PrivateMode) base.Show();
+			if (PrivateMode) {
+				CanClose = false;
+				base.Show();
+			}
 
 			// 通常モード
 			else {
 				// Only the modal (normal) path allows closing; private mode shows modeless and
-				// leaves CanClose false.
+				// sets CanClose false, so closing only hides it.
 				CanClose = true;
 				base.ShowDialog();
 			}

@@ -21,14 +21,22 @@ namespace SampleExplorerTests {
 		}
 
 		[Fact]
-		public void TheButtonOpensTheSelectWindowWithTheAdviceWhenNoFileIsLoaded() {
-			Host.Run(host => {
+		public void TheButtonOpensTheSelectWindowWithTheAdviceWhenNoFileIsLoadedAndInPrivateModeEachTimeItIsPressed() {
+			Host.WithSettingsKey(() => Host.Run(host => {
 				Host.WhileSelectOpen(host, select => {
 					Assert.Equal("サンプルエクスプローラー", select.Text);
 					CsvTree tree = Host.Field<CsvTree>(select, "treeView");
 					Assert.Equal(new[] { Inc.noFileAdvice }, tree.Nodes.Cast<TreeNode>().Select(n => "1\t" + n.Text + "\n"));
+					Host.SwitchPrivateMode(select);
 				});
-			});
+				// Private mode, kept in the settings key, opens the window modeless; closing it only hides it.
+				for (int press = 0; press < 2; press++) {
+					host.ButtonOf("サンプルエクスプローラ").PerformClick();
+					Assert.True(Connect.Selecter.Visible && Host.Item(Connect.Selecter, "menuPrivate").Checked);
+					Connect.Selecter.Close();
+				}
+				Assert.False(Connect.Selecter.IsDisposed);
+			}));
 		}
 
 		[Fact]
