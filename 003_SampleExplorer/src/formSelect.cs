@@ -377,6 +377,9 @@ namespace SampleExplorer
 				// Only the modal (normal) path allows closing; private mode shows modeless and
 				// sets CanClose false, so closing only hides it.
 				CanClose = true;
+				// Mono's ShowDialog disables a form that still has its handle from a modeless show,
+				// which then cannot close; without the handle it shows as on the first open.
+				if (IsHandleCreated) DestroyHandle();
 				base.ShowDialog();
 			}
 		}

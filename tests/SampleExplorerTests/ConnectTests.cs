@@ -36,6 +36,9 @@ namespace SampleExplorerTests {
 					Connect.Selecter.Close();
 				}
 				Assert.False(Connect.Selecter.IsDisposed);
+				// Once private mode is left, the next press opens the hidden window modal, and it closes.
+				Host.Item(Connect.Selecter, "menuPrivate").PerformClick();
+				Host.WhileSelectOpen(host, select => Assert.True(select.Enabled));
 			}));
 		}
 
